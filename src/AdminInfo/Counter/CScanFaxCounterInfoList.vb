@@ -1,0 +1,120 @@
+Namespace AdminInfo.Counter
+    ''' <summary>
+    ''' A typed CollectionBase list of scan and fax counters. Add, Insert and the Item setter reject
+    ''' Nothing items.
+    ''' </summary>
+    <Xml.Serialization.XmlTypeAttribute(Namespace:="DataObjectV511s.Device.AdminInfo.Counter")> _
+    Public Class CScanFaxCounterInfoList
+        Inherits CollectionBase
+
+#Region " ENUM "
+        ''' <summary>
+        ''' GetByType searches by these member names as text. Renaming a member breaks lookups of
+        ''' data that uses the old name; reordering does not.
+        ''' </summary>
+        Public Enum ETotalScanFaxCounterType As Integer
+            DocumentReadTotal
+            DocumentReadLarge
+            FaxReceive
+            FaxSend
+            ScanPrintBwTotal
+            ScanPrintColorTotal
+            ScanPrintBwLarge
+            ScanPrintColorLarge
+        End Enum
+#End Region
+
+#Region " FUNCTION "
+
+#Region " Methods "
+        ''' <summary>
+        ''' XmlSerializer needs this indexer and the one-argument Add.
+        ''' </summary>
+        Default Public Property Item(ByVal index As Integer) As Parameter.CScanFaxCounterInfo
+            Get
+                Return CType(MyBase.List.Item(index), Parameter.CScanFaxCounterInfo)
+            End Get
+            Set(ByVal Value As Parameter.CScanFaxCounterInfo)
+                MyBase.List.Item(index) = Value
+            End Set
+        End Property
+
+        Public Function Add(ByVal value As Parameter.CScanFaxCounterInfo) As Integer
+            Return MyBase.List.Add(value)
+        End Function
+
+        Public Function IndexOf(ByVal value As Parameter.CScanFaxCounterInfo) As Integer
+            Return MyBase.List.IndexOf(value)
+        End Function
+
+        Public Sub Insert(ByVal index As Integer, ByVal value As Parameter.CScanFaxCounterInfo)
+            MyBase.List.Insert(index, value)
+        End Sub
+
+        Public Sub Remove(ByVal value As Parameter.CScanFaxCounterInfo)
+            MyBase.List.Remove(value)
+        End Sub
+
+        Public Function Contains(ByVal value As Parameter.CScanFaxCounterInfo) As Boolean
+            Return MyBase.List.Contains(value)
+        End Function
+
+        ''' <summary>
+        ''' Each element is cloned with its own Copy, and the order is kept.
+        ''' </summary>
+        Public Function Copy() As CScanFaxCounterInfoList
+            Dim retObjInfo As New CScanFaxCounterInfoList
+            Dim i As Integer
+            For i = 0 To Me.Count - 1
+                retObjInfo.Add(Me.Item(i).Copy)
+            Next i
+            Return retObjInfo
+        End Function
+
+        ''' <summary>
+        ''' Order-sensitive, element by element. A Nothing argument returns False.
+        ''' </summary>
+        Public Overloads Function Equals(ByVal objInfo As CScanFaxCounterInfoList) As Boolean
+            If objInfo Is Nothing Then
+                Return False
+            End If
+            If objInfo.Count <> Me.Count Then
+                Return False
+            End If
+            Dim i As Integer
+            For i = 0 To Me.Count - 1
+                If objInfo.Item(i).Equals(Me.Item(i)) = False Then
+                    Return False
+                End If
+            Next i
+            Return True
+        End Function
+
+        ''' <summary>
+        ''' GetByType()
+        ''' </summary>
+        ''' <param name="_Type">
+        ''' </param>
+        ''' <returns></returns>
+        ''' <remarks></remarks>
+        Public Function GetByType(ByVal _Type As ETotalScanFaxCounterType) As Long
+            ' For example, FaxSend becomes "FaxSend", matched exactly and case-sensitively against
+            ' each item's Type.
+            Dim keyType As String = _Type.ToString
+            Dim i As Integer
+            For i = 0 To Me.Count - 1
+                If Me.Item(i).Type.Equals(keyType) = True Then
+                    ' Convert.ToInt64 raises an exception if Count cannot be converted, rather
+                    ' than returning -1.
+                    Return Convert.ToInt64(Me.Item(i).Count)
+                End If
+            Next i
+            ' -1 means no entry of that type exists, which is distinct from a stored count of 0.
+            Return -1
+        End Function
+#End Region
+
+#End Region
+
+    End Class
+End Namespace
