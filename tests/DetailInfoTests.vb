@@ -1,15 +1,13 @@
-Imports DRADEVIO.bt.psa.v4.DataObjectV511s.Device.AdminSetting.DetailInfo
-
 Public Class DetailInfoTests
 
     <Fact>
     Public Sub CapabilityFlagsReadTheirOwnTextConventions()
-        Dim sensor As New CSensor
+        Dim sensor As New AdminSetting.DetailInfo.CSensor
         Assert.True(sensor.IsColor)
         sensor.ColorSpace = "fullcolor"
         Assert.False(sensor.IsColor)
 
-        Dim support As New CSupportFunction
+        Dim support As New AdminSetting.DetailInfo.CSupportFunction
         support.CopyInfo = "True"
         Assert.True(support.IsSupportCopy)
         Assert.False(support.IsSupportIfax)
@@ -22,13 +20,13 @@ Public Class DetailInfoTests
         support.Scan = ""
         Assert.Throws(Of InvalidCastException)(Function() support.IsSupportScan)
 
-        Dim hdd As New Parameter.CHdd
+        Dim hdd As New AdminSetting.DetailInfo.Parameter.CHdd
         hdd.Installed = "True"
         Assert.True(hdd.IsInstalled)
         hdd.IsInstalled = False
         Assert.Equal("False", hdd.Installed)
 
-        Dim cards As New Parameter.CEnableCardType
+        Dim cards As New AdminSetting.DetailInfo.Parameter.CEnableCardType
         Assert.False(cards.EnableFelica)
         cards.EnableFelica = True
         cards.EnableMifare = False
