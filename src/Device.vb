@@ -370,7 +370,7 @@ Public Class CDeviceBox
     Private myUserBoxList As CUserBoxList
     Private myRelayBoxList As CRelayBoxList
     Private myBulletinBoardBoxList As CBulletinBoardBoxList
-    Private myBoxConfigurationInfo As CBoxConfigurationInfo
+    Private myBoxConfigurationInfo As CSystemBoxConfiguration
 
 #End Region
 
@@ -401,11 +401,11 @@ Public Class CDeviceBox
             myBulletinBoardBoxList = value
         End Set
     End Property
-    Public Property BoxConfigurationInfo() As CBoxConfigurationInfo
+    Public Property BoxConfigurationInfo() As CSystemBoxConfiguration
         Get
             Return myBoxConfigurationInfo
         End Get
-        Set(ByVal value As CBoxConfigurationInfo)
+        Set(ByVal value As CSystemBoxConfiguration)
             myBoxConfigurationInfo = value
         End Set
     End Property
@@ -424,7 +424,7 @@ Public Class CDeviceBox
         myUserBoxList = New CUserBoxList
         myRelayBoxList = New CRelayBoxList
         myBulletinBoardBoxList = New CBulletinBoardBoxList
-        myBoxConfigurationInfo = New CBoxConfigurationInfo
+        myBoxConfigurationInfo = New CSystemBoxConfiguration
     End Sub
     ''' <summary>
     ''' 複製を作成します
