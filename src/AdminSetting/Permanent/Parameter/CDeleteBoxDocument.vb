@@ -1,0 +1,19 @@
+Namespace AdminSetting.Permanent.Parameter
+    ''' <summary>
+    ''' Deletion of box documents (CSecurity.DeleteBoxDocument). CSecurity.Copy shares it as is.
+    ''' </summary>
+    <System.Xml.Serialization.XmlTypeAttribute(Namespace:="DataObjectV511s.Device.AdminSetting.Permanent.Parameter")> Public Class CDeleteBoxDocument
+
+#Region "Methods"
+
+        Public Sub New()
+        End Sub
+
+        Public Overloads Function Equals(ByVal objInfo As CDeleteBoxDocument) As Boolean
+            Return True
+        End Function
+
+#End Region
+
+    End Class
+End Namespace

@@ -1,0 +1,55 @@
+Namespace AdminSetting.Permanent.Parameter
+    ''' <summary>
+    ''' View-permission groups (CReferLicenceSetting.ReferLicenceGroupList).
+    ''' </summary>
+    <System.Xml.Serialization.XmlTypeAttribute(Namespace:="DataObjectV511s.Device.AdminSetting.Permanent.Parameter")> Public Class CReferLicenceGroupList
+        Inherits CollectionBase
+
+        Default Public Property Item(ByVal index As Integer) As CReferLicenceGroup
+            Get
+                Return CType(Me.List.Item(index), CReferLicenceGroup)
+            End Get
+            Set(ByVal Value As CReferLicenceGroup)
+                Me.List.Item(index) = Value
+            End Set
+        End Property
+        Public Function Add(ByVal value As CReferLicenceGroup) As Integer
+            Return Me.List.Add(value)
+        End Function
+        Public Function IndexOf(ByVal value As CReferLicenceGroup) As Integer
+            Return Me.List.IndexOf(value)
+        End Function
+        Public Sub Insert(ByVal index As Integer, ByVal value As CReferLicenceGroup)
+            Me.List.Insert(index, value)
+        End Sub
+        Public Sub Remove(ByVal value As CReferLicenceGroup)
+            Me.List.Remove(value)
+        End Sub
+        Public Function Contains(ByVal value As CReferLicenceGroup) As Boolean
+            Return Me.List.Contains(value)
+        End Function
+
+        Public Function Copy() As CReferLicenceGroupList
+            Dim outInfo As New CReferLicenceGroupList()
+            For i As Integer = 0 To Me.Count - 1
+                outInfo.Add(Me.Item(i).Copy())
+            Next
+            Return outInfo
+        End Function
+
+        Public Overloads Function Equals(ByVal objInfo As CReferLicenceGroupList) As Boolean
+            If objInfo Is Nothing Then
+                Return False
+            End If
+            If objInfo.Count <> Me.Count Then
+                Return False
+            End If
+            For i As Integer = 0 To Me.Count - 1
+                If Not (objInfo.Item(i).Equals(Me.Item(i))) Then
+                    Return False
+                End If
+            Next
+            Return True
+        End Function
+    End Class
+End Namespace
