@@ -462,6 +462,14 @@ Namespace Common
 
         End Function
 
+        ''' <summary>
+        ''' 初期値を設定します
+        ''' </summary>
+        Public Sub SetDefault()
+            myX = ""
+            myY = ""
+        End Sub
+
 #End Region
 
     End Class
@@ -578,6 +586,15 @@ Namespace Common
             Return True
 
         End Function
+
+        ''' <summary>
+        ''' 初期値を設定します
+        ''' </summary>
+        Public Sub SetDefault()
+            myEnable = ""
+            myDirection = ""
+            myValue = ""
+        End Sub
 
 #End Region
 

@@ -24,7 +24,7 @@ Namespace Address.Parameter
     '--- 読込・書込データ
     Private myAutoInfo As String
     Private mySizeCode As String
-    Private myDimension As CDimension2
+    Private myDimension As Common.CCommonDimension
     Private myFeedDirection As String
 
     '' Define Constant
@@ -136,11 +136,11 @@ Namespace Address.Parameter
     End Property
 
     <XmlElement(ElementName := "Dimension2")> _
-    Public Property Dimension() As CDimension2
+    Public Property Dimension() As Common.CCommonDimension
       Get
         Return myDimension
       End Get
-      Set(ByVal Value As CDimension2)
+      Set(ByVal Value As Common.CCommonDimension)
         myDimension = Value
       End Set
     End Property
@@ -163,7 +163,7 @@ Namespace Address.Parameter
       ' The constructor leaves size code and feed direction empty; only SetDefault fills in A3 and
       ' SEF.
       mySizeCode = ""
-      myDimension = New CDimension2()
+      myDimension = New Common.CCommonDimension()
       myFeedDirection = ""
     End Sub
 

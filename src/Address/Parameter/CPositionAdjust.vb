@@ -21,24 +21,24 @@ Namespace Address.Parameter
 
     '' フィールド
     '--- 読込・書込データ
-    Private myHorizontal As CHorizontal
-    Private myVertical As CVertical
+    Private myHorizontal As Common.CCommonHorizontal
+    Private myVertical As Common.CCommonHorizontal
 
     '' プロパティ
-    Public Property Horizontal() As CHorizontal
+    Public Property Horizontal() As Common.CCommonHorizontal
       Get
         Return myHorizontal
       End Get
-      Set(ByVal Value As CHorizontal)
+      Set(ByVal Value As Common.CCommonHorizontal)
         myHorizontal = Value
       End Set
     End Property
 
-    Public Property Vertical() As CVertical
+    Public Property Vertical() As Common.CCommonHorizontal
       Get
         Return myVertical
       End Get
-      Set(ByVal Value As CVertical)
+      Set(ByVal Value As Common.CCommonHorizontal)
         myVertical = Value
       End Set
     End Property
@@ -47,8 +47,8 @@ Namespace Address.Parameter
     Public Sub New()
       ' Both parts are created up front so Copy, Equals and SetDefault can call into them without
       ' null checks. Setting either property to Nothing makes those calls throw.
-      myHorizontal = New CHorizontal()
-      myVertical = New CVertical()
+      myHorizontal = New Common.CCommonHorizontal()
+      myVertical = New Common.CCommonHorizontal()
     End Sub
 
     '' メソッド
