@@ -783,12 +783,12 @@ Namespace UserAuth
         If Not (i = listIdx) AndAlso _
            Not (Item(i).IsDeleted) Then
           If Item(i).UserAuthData.AuthData = CardAuthID Then
-            Return False
+            Return True
           End If
         End If
       Next
 
-      Return True
+      Return False
     End Function
 
 #Region "Implements ICopyPastable"
