@@ -13,6 +13,14 @@ Public Class DeviceTests
         device.ModelName = "Model 1"
         device.DeviceDataB02.Address.AbbrCollection.Add(NewAbbr("1", Common.CEnumDefine.EEditFlag.Registered))
         device.DeviceData.DeviceAdminSetting.PermanentSetting.Panel.Unit = "Inch"
+        device.DeviceData.DeviceAdminSetting.PermanentSetting.Fax.SenderInfoApportion = "On"
+        device.DeviceData.DeviceAdminSetting.PermanentSetting.Security.SslCertificate = "On"
+        For Each name As String In New String() {"Scan", "Fax"}
+            Dim page As New Address.Parameter.CProgramPageName
+            page.Index = CStr(device.DeviceDataB02.Address.ProgramPageNameInf.Count + 1)
+            page.Name = name
+            device.DeviceDataB02.Address.ProgramPageNameInf.Add(page)
+        Next
         Dim user As New UserAuth.CUserInfo
         user.AuthUserSetting.UserName = "ann"
         device.DeviceData.Authentication.UserCollection.Add(user)
@@ -40,6 +48,21 @@ Public Class DeviceTests
         copied.DeviceData.Authentication.UserCollection(0).AuthUserSetting.UserName = "bob"
         Assert.False(copied.Equals(device))
 
+        copied = device.Copy()
+        Assert.Equal("Fax", copied.DeviceDataB02.Address.ProgramPageNameInf(1).Name)
+        Assert.True(copied.DeviceData.DeviceAdminSetting.PermanentSetting.Fax.EnableSenderInfoApportion)
+        Assert.True(copied.DeviceData.DeviceAdminSetting.PermanentSetting.Security.IsSslCertificate)
+        copied.DeviceDataB02.Address.ProgramPageNameInf(1).Name = "Other"
+        Assert.False(copied.Equals(device))
+        Assert.Equal("Fax", device.DeviceDataB02.Address.ProgramPageNameInf(1).Name)
+        copied = device.Copy()
+        copied.DeviceData.DeviceAdminSetting.PermanentSetting.Fax.SenderInfoApportion = Nothing
+        Assert.False(copied.Equals(device))
+        Assert.False(device.Equals(copied))
+        copied = device.Copy()
+        copied.DeviceData.DeviceAdminSetting.PermanentSetting.Security.SslCertificate = "Off"
+        Assert.False(copied.Equals(device))
+
         Dim cloned As Object = device.Clone()
         Assert.IsType(Of CDevice)(cloned)
         Assert.True(CType(cloned, CDevice).Equals(device))
@@ -62,6 +85,8 @@ Public Class DeviceTests
         Dim back As CDevice = CType(serializer.Deserialize(New System.IO.StringReader(xml)), CDevice)
         Assert.Equal(xml, ToXml(back))
         Assert.True(back.Equals(device))
+        Assert.Equal(2, back.DeviceDataB02.Address.ProgramPageNameInf.Count)
+        Assert.Equal("Scan", back.DeviceDataB02.Address.ProgramPageNameInf(0).Name)
     End Sub
 
     <Fact>

@@ -280,6 +280,7 @@ Namespace AdminSetting.Permanent
                 .FaxSender = Me.FaxSender.Copy()
                 .PCFaxSetting = Me.PCFaxSetting.Copy()
                 .ReceiveInfoApportion = Me.ReceiveInfoApportion
+                .SenderInfoApportion = Me.SenderInfoApportion
                 .Forwarding2 = Me.Forwarding2.Copy()
                 .PCFaxSetting2 = Me.PCFaxSetting2.Copy()
             End With
@@ -384,6 +385,11 @@ Namespace AdminSetting.Permanent
 
                 '受信情報振り分け.
                 If Me.ReceiveInfoApportion.Equals(.ReceiveInfoApportion) = False Then
+                    Return False
+                End If
+
+                '送信情報振り分け. New leaves it Nothing, so the shared String.Equals is used.
+                If String.Equals(Me.SenderInfoApportion, .SenderInfoApportion) = False Then
                     Return False
                 End If
 

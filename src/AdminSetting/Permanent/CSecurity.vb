@@ -304,6 +304,9 @@ Namespace AdminSetting.Permanent
                 If HoldBoxJob.Equals(.HoldBoxJob) = False Then
                     Return False
                 End If
+                If SslCertificate.Equals(.SslCertificate) = False Then
+                    Return False
+                End If
                 If DeleteTouchAndPrint.Equals(.DeleteTouchAndPrint) = False Then
                     Return False
                 End If
