@@ -62,6 +62,14 @@ Public Class DeviceTests
         copied = device.Copy()
         copied.DeviceData.DeviceAdminSetting.PermanentSetting.Security.SslCertificate = "Off"
         Assert.False(copied.Equals(device))
+        Assert.NotSame(device.DeviceData.DeviceAdminSetting.PermanentSetting.Security.DeleteBoxDocument, copied.DeviceData.DeviceAdminSetting.PermanentSetting.Security.DeleteBoxDocument)
+        device.DeviceData.DeviceAdminSetting.PermanentSetting.OperationLevel.AddressLock = AdminSetting.Permanent.COperationLevel.AddressLock_Allow
+        device.DeviceData.DeviceAdminSetting.NetworkSetting.WindowsNetwork.IsEnable = True
+        copied = device.Copy()
+        Assert.True(copied.DeviceData.DeviceAdminSetting.NetworkSetting.WindowsNetwork.IsEnable)
+        Assert.True(copied.Equals(device))
+        copied.DeviceData.DeviceAdminSetting.NetworkSetting.WindowsNetwork.IsEnable = False
+        Assert.False(copied.Equals(device))
 
         Dim cloned As Object = device.Clone()
         Assert.IsType(Of CDevice)(cloned)

@@ -2,6 +2,7 @@ Public Class NetworkTests
 
     <Fact>
     Public Sub SnmpUsersAndFilteringRangesAreFoundByTheirKeys()
+        Assert.False(New AdminSetting.Network.CMailReceiveSmtp().IsEnable)
         Dim users As AdminSetting.Network.CUserList = New AdminSetting.CDeviceNetworkSetting().Snmp.UserList
         Assert.Throws(Of NullReferenceException)(Function() users.IsSetPassword())
 

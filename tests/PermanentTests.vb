@@ -14,11 +14,11 @@ Public Class PermanentTests
         Assert.False(auth.IsBiometric())
         Assert.Equal(AdminSetting.Permanent.CAuthDeviceSetting.AuthDataTypeEnum.Felica, auth.AuthDataType)
         auth.CardAuthSetting.CardType = "FcfCampus"
-        Assert.True(auth.CardAuthSetting.IsFcfCampus)
-        Assert.False(auth.CardAuthSetting.IsFcfGeneral)
         Assert.Equal(AdminSetting.Permanent.CAuthDeviceSetting.AuthDataTypeEnum.FcfCampus, auth.AuthDataType)
         auth.CardAuthSetting.CardType = "LegicPid"
         Assert.Equal(AdminSetting.Permanent.CAuthDeviceSetting.AuthDataTypeEnum.LegicPid, auth.AuthDataType)
+        auth.DeviceAuthMethod = ""
+        Assert.Equal(AdminSetting.Permanent.CAuthDeviceSetting.AuthDataTypeEnum.None, auth.AuthDataType)
         auth.DeviceAuthMethod = AdminSetting.Permanent.CAuthDeviceSetting.DeviceAuthMethod_BiometricAuth
         Assert.False(auth.IsCard())
         Assert.Equal(AdminSetting.Permanent.CAuthDeviceSetting.AuthDataTypeEnum.Biometric, auth.AuthDataType)

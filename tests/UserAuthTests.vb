@@ -109,7 +109,8 @@ Public Class UserAuthTests
 
         user.AuthCounter.TotalCounterList.Add(New UserAuth.Parameter.CTotalCounter With {.CounterType = "FullColor", .Count = "40"})
         user.AuthCounter.TotalCounterList.Add(New UserAuth.Parameter.CTotalCounter With {.CounterType = "Total", .Count = "100"})
-        Assert.Equal(Tabbed("5|Normal|100||40|"), user.GetCounterPackageDataRecord())
+        Assert.Equal(Tabbed("5|Normal|100||40"), user.GetCounterPackageDataRecord())
+        Assert.Equal(5, Cols(UserAuth.CUserInfo.GetCounterPackageHeader()).Length)
     End Sub
 
     <Fact>
@@ -127,7 +128,7 @@ Public Class UserAuthTests
         track.TrackCounter.TotalCounterList.Add(New UserAuth.Parameter.CTotalCounter With {.CounterType = "Bw", .Count = "9"})
         Assert.Equal(17, Cols(UserAuth.CTrackInfo.GetPackageHeader()).Length)
         Assert.Equal(Tabbed("True|pw|7|Sales|False||False||True||50|False|||||memo"), track.GetPackageDataRecord())
-        Assert.Equal(Tabbed("7|Account||9||"), track.GetCounterPackageDataRecord())
+        Assert.Equal(Tabbed("7|Account||9|"), track.GetCounterPackageDataRecord())
         track.SetDefault()
         Assert.Equal(Tabbed("False||||False||False||False|||False|||||"), track.GetPackageDataRecord())
     End Sub

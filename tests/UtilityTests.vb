@@ -9,6 +9,7 @@ Public Class UtilityTests
         Assert.Equal("2024", CDataUtility.GetValueByPath(info, "Time.Year"))
         Assert.Equal("", CDataUtility.GetValueByPath(info, "UsreName"))
         Assert.Equal("", CDataUtility.GetValueByPath(info, "Time.Yaer"))
+        Assert.Equal("NotRegistered", CDataUtility.GetValueByPath(New Address.CAbbr, "EditFlag"))
         info.Time = Nothing
         Assert.Equal("", CDataUtility.GetValueByPath(info, "Time.Year"))
     End Sub

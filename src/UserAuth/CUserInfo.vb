@@ -474,7 +474,7 @@ Namespace UserAuth
       Next
       sBuild.Append(Total & ControlChars.Tab)
       sBuild.Append(Bw & ControlChars.Tab)
-      sBuild.Append(FullColor & ControlChars.Tab)
+      sBuild.Append(FullColor)
 
       Return sBuild.ToString
     End Function

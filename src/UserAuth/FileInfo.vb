@@ -585,11 +585,10 @@ Namespace UserAuth
                     Exit For
                 End If
             Next
-            ' Every count is followed by a tab, including FullColorCount, so this row ends with a
-            ' tab while the counter header does not.
+            ' The last count has no trailing tab, matching GetCounterPackageHeader.
             strBuf.Append(totalCount + Constants.vbTab)
             strBuf.Append(BwCount + Constants.vbTab)
-            strBuf.Append(FullColorCount + Constants.vbTab)
+            strBuf.Append(FullColorCount)
 
             Return strBuf.ToString()
         End Function

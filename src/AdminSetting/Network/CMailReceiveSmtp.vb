@@ -22,7 +22,7 @@ Namespace AdminSetting.Network
         ' <summary>
         ' Definition of member variables
         ' </summary>
-        Private myEnable As String = CStr(False)
+        Private myEnable As String = SslType_Off
         Private mySslType As String = SslType_Off
         ''' <summary>
         ''' Defaults are kept as text: plain port 25, SSL port 465, TimeOut 300 and MaxConnectCount

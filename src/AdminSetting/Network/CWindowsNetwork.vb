@@ -163,6 +163,7 @@ Namespace AdminSetting.Network
 				.PrintFunction = Me.PrintFunction.Copy()
 				.Wins = Me.Wins.Copy()
 				.DirectHosting = Me.DirectHosting
+				.IsEnable = Me.IsEnable
 			End With
 			Return tempCopy
 
@@ -208,6 +209,10 @@ Namespace AdminSetting.Network
 			' "On" and "Enabled" are unequal here, though IsEnableDirectHosting reads both as
 			' True.
 			If Me.DirectHosting.Equals(_info.DirectHosting) = False Then
+				Return (False)
+			End If
+
+			If Me.IsEnable <> _info.IsEnable Then
 				Return (False)
 			End If
 

@@ -164,12 +164,12 @@ Namespace AdminSetting.Permanent
             If (Me.IsBiometric) Then Return AuthDataTypeEnum.Biometric
             If (Me.IsFelica) Then Return AuthDataTypeEnum.Felica
             If (Me.IsMifare) Then Return AuthDataTypeEnum.Mifare
-            If (Me.CardAuthSetting.IsHid) Then Return AuthDataTypeEnum.Hid
-            If (Me.CardAuthSetting.IsMifarePid) Then Return AuthDataTypeEnum.MifarePid
-            If (Me.CardAuthSetting.IsLegicPid) Then Return AuthDataTypeEnum.LegicPid
-            If (Me.CardAuthSetting.IsSsfc) Then Return AuthDataTypeEnum.Ssfc
-            If (Me.CardAuthSetting.IsFcfGeneral) Then Return AuthDataTypeEnum.FcfGeneral
-            If (Me.CardAuthSetting.IsFcfCampus) Then Return AuthDataTypeEnum.FcfCampus
+            If (Me.IsHid) Then Return AuthDataTypeEnum.Hid
+            If (Me.IsMifarePid) Then Return AuthDataTypeEnum.MifarePid
+            If (Me.IsLegicPid) Then Return AuthDataTypeEnum.LegicPid
+            If (Me.IsSsfc) Then Return AuthDataTypeEnum.Ssfc
+            If (Me.IsFcfGeneral) Then Return AuthDataTypeEnum.FcfGeneral
+            If (Me.IsFcfCampus) Then Return AuthDataTypeEnum.FcfCampus
             If (Me.IsHidIClass) Then Return AuthDataTypeEnum.HidIClass
             Return AuthDataTypeEnum.None
         End Get

@@ -177,7 +177,9 @@ Namespace AdminSetting.Permanent
                 If Not Me.IsOverlayLock.Equals(.IsOverlayLock) Then
                     Return False
                 End If
-                If Not Me.IsAddressLock.Equals(.IsAddressLock) Then
+                ' Compared as raw text: AddressLock also holds the named AddressLock_* values, which CBool
+                ' cannot read.
+                If Not Me.AddressLock.Equals(.AddressLock) Then
                     Return False
                 End If
                 If Not Me.IsDeleteJobLock.Equals(.IsDeleteJobLock) Then

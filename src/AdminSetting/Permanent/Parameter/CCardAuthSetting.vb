@@ -1,7 +1,6 @@
 Namespace AdminSetting.Permanent.Parameter
     ''' <summary>
     ''' Card authentication setting (CAuthDeviceSetting.CardAuthSetting).
-    ''' The Is* views compare CardType with the CAuthDeviceSetting.CardType_* constants.
     ''' </summary>
     <System.Xml.Serialization.XmlTypeAttribute(Namespace:="DataObjectV511s.Device.AdminSetting.Permanent.Parameter")> Public Class CCardAuthSetting
 
@@ -20,42 +19,6 @@ Namespace AdminSetting.Permanent.Parameter
             Set(ByVal value As String)
                 myCardType = value
             End Set
-        End Property
-
-        Public ReadOnly Property IsHid() As Boolean
-            Get
-                Return CAuthDeviceSetting.CardType_Hid.Equals(myCardType)
-            End Get
-        End Property
-
-        Public ReadOnly Property IsMifarePid() As Boolean
-            Get
-                Return CAuthDeviceSetting.CardType_MifarePid.Equals(myCardType)
-            End Get
-        End Property
-
-        Public ReadOnly Property IsLegicPid() As Boolean
-            Get
-                Return CAuthDeviceSetting.CardType_LegicPid.Equals(myCardType)
-            End Get
-        End Property
-
-        Public ReadOnly Property IsSsfc() As Boolean
-            Get
-                Return CAuthDeviceSetting.CardType_Ssfc.Equals(myCardType)
-            End Get
-        End Property
-
-        Public ReadOnly Property IsFcfGeneral() As Boolean
-            Get
-                Return CAuthDeviceSetting.CardType_FcfGeneral.Equals(myCardType)
-            End Get
-        End Property
-
-        Public ReadOnly Property IsFcfCampus() As Boolean
-            Get
-                Return CAuthDeviceSetting.CardType_FcfCampus.Equals(myCardType)
-            End Get
         End Property
 
 #End Region

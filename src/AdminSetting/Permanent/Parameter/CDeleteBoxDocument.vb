@@ -1,6 +1,6 @@
 Namespace AdminSetting.Permanent.Parameter
     ''' <summary>
-    ''' Deletion of box documents (CSecurity.DeleteBoxDocument). CSecurity.Copy shares it as is.
+    ''' Deletion of box documents (CSecurity.DeleteBoxDocument).
     ''' </summary>
     <System.Xml.Serialization.XmlTypeAttribute(Namespace:="DataObjectV511s.Device.AdminSetting.Permanent.Parameter")> Public Class CDeleteBoxDocument
 
@@ -8,6 +8,10 @@ Namespace AdminSetting.Permanent.Parameter
 
         Public Sub New()
         End Sub
+
+        Public Function Copy() As CDeleteBoxDocument
+            Return New CDeleteBoxDocument
+        End Function
 
         Public Overloads Function Equals(ByVal objInfo As CDeleteBoxDocument) As Boolean
             Return True

@@ -52,9 +52,9 @@ Public Class CDataUtility
                 Return ""
             End If
 
-            ' Only a String-typed property ends the walk. Any other type recurses into its value
-            ' with the rest of the path.
-            If prop.PropertyType.Name.Equals("String") Then
+            ' A String-typed property or the last name of the path ends the walk. Any other type
+            ' recurses into its value with the rest of the path.
+            If index = -1 OrElse prop.PropertyType.Name.Equals("String") Then
                 Return Convert.ToString(value)
             Else
                 'まだ目的の深さに到達していないので再帰
