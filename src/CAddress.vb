@@ -20,9 +20,7 @@ Imports DRADEVIO.bt.psa.v4.DataObjectV511s.Device.Address.Parameter
 
     Public Property AbbrCollection() As CAbbrCollection
         Get
-            Dim GetValue_AbbrCollection As CAbbrCollection
-            GetValue_AbbrCollection = Me.myAbbrCollection
-            Return GetValue_AbbrCollection
+            Return Me.myAbbrCollection
         End Get
         Set(ByVal Value As CAbbrCollection)
             Me.myAbbrCollection = Value
@@ -31,9 +29,7 @@ Imports DRADEVIO.bt.psa.v4.DataObjectV511s.Device.Address.Parameter
 
     Public Property GroupAbbrCollection() As CGroupAbbrCollection
         Get
-            Dim GetValue_AbbrCollection As CGroupAbbrCollection
-            GetValue_AbbrCollection = Me.myGroupAbbrCollection
-            Return GetValue_AbbrCollection
+            Return Me.myGroupAbbrCollection
         End Get
         Set(ByVal Value As CGroupAbbrCollection)
             Me.myGroupAbbrCollection = Value
@@ -42,9 +38,7 @@ Imports DRADEVIO.bt.psa.v4.DataObjectV511s.Device.Address.Parameter
 
     Public Property ProgramKeyCollection() As CProgramKeyCollection
         Get
-            Dim GetValue_AbbrCollection As CProgramKeyCollection
-            GetValue_AbbrCollection = Me.myProgramKeyCollection
-            Return GetValue_AbbrCollection
+            Return Me.myProgramKeyCollection
         End Get
         Set(ByVal Value As CProgramKeyCollection)
             Me.myProgramKeyCollection = Value
@@ -53,9 +47,7 @@ Imports DRADEVIO.bt.psa.v4.DataObjectV511s.Device.Address.Parameter
 
     Public Property AbbrConfiguration() As CAddressConfiguration
         Get
-            Dim GetValue_AbbrConfiguration As CAddressConfiguration
-            GetValue_AbbrConfiguration = Me.myAbbrConfiguration
-            Return GetValue_AbbrConfiguration
+            Return Me.myAbbrConfiguration
         End Get
         Set(ByVal Value As CAddressConfiguration)
             Me.myAbbrConfiguration = Value
@@ -64,9 +56,7 @@ Imports DRADEVIO.bt.psa.v4.DataObjectV511s.Device.Address.Parameter
 
     Public Property GroupAbbrConfiguration() As CAddressConfiguration
         Get
-            Dim GetValue_AbbrConfiguration As CAddressConfiguration
-            GetValue_AbbrConfiguration = Me.myGroupAbbrConfiguration
-            Return GetValue_AbbrConfiguration
+            Return Me.myGroupAbbrConfiguration
         End Get
         Set(ByVal Value As CAddressConfiguration)
             Me.myGroupAbbrConfiguration = Value
@@ -75,9 +65,7 @@ Imports DRADEVIO.bt.psa.v4.DataObjectV511s.Device.Address.Parameter
 
     Public Property ProgramKeyConfiguration() As CAddressConfiguration
         Get
-            Dim GetValue_ProgramKeyConfiguration As CAddressConfiguration
-            GetValue_ProgramKeyConfiguration = Me.myProgramKeyConfiguration
-            Return GetValue_ProgramKeyConfiguration
+            Return Me.myProgramKeyConfiguration
         End Get
         Set(ByVal Value As CAddressConfiguration)
             Me.myProgramKeyConfiguration = Value
@@ -86,9 +74,7 @@ Imports DRADEVIO.bt.psa.v4.DataObjectV511s.Device.Address.Parameter
 
     Public Property DefulatAddressSetting() As CDefulatAddressSetting
         Get
-            Dim GetValue_DefulatAddress As CDefulatAddressSetting
-            GetValue_DefulatAddress = Me.myDefulatAddressSetting
-            Return GetValue_DefulatAddress
+            Return Me.myDefulatAddressSetting
         End Get
         Set(ByVal Value As CDefulatAddressSetting)
             Me.myDefulatAddressSetting = Value
@@ -97,9 +83,7 @@ Imports DRADEVIO.bt.psa.v4.DataObjectV511s.Device.Address.Parameter
 
     Public Property CopyConfiguration() As CCopyConfiguration
         Get
-            Dim GetValue_CopyConfiguration As CCopyConfiguration
-            GetValue_CopyConfiguration = Me.myCopyConfiguration
-            Return GetValue_CopyConfiguration
+            Return Me.myCopyConfiguration
         End Get
         Set(ByVal Value As CCopyConfiguration)
             Me.myCopyConfiguration = Value
@@ -108,9 +92,7 @@ Imports DRADEVIO.bt.psa.v4.DataObjectV511s.Device.Address.Parameter
 
     Public Property ProgramPageNameInf() As CProgramPageNameInf
         Get
-            Dim GetValue_PageNameInf As CProgramPageNameInf
-            GetValue_PageNameInf = Me.myProgramPageNameInf
-            Return GetValue_PageNameInf
+            Return Me.myProgramPageNameInf
         End Get
         Set(ByVal Value As CProgramPageNameInf)
             Me.myProgramPageNameInf = Value

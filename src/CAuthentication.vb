@@ -13,9 +13,7 @@ Imports DRADEVIO.bt.psa.v4.DataObjectV511s.Device.UserAuth
     Private myMiddleServerInf As CMiddleServerInf
     Public Property AuthSetting() As CAuthSetting
         Get
-            Dim GetValue_AuthSetting As CAuthSetting
-            GetValue_AuthSetting = Me.myAuthSetting
-            Return GetValue_AuthSetting
+            Return Me.myAuthSetting
         End Get
         Set(ByVal Value As CAuthSetting)
             Me.myAuthSetting = Value
@@ -24,9 +22,7 @@ Imports DRADEVIO.bt.psa.v4.DataObjectV511s.Device.UserAuth
 
     Public Property UserCollection() As CUserInfoCollection
         Get
-            Dim GetValue_UserCollection As CUserInfoCollection
-            GetValue_UserCollection = Me.myUserCollection
-            Return GetValue_UserCollection
+            Return Me.myUserCollection
         End Get
         Set(ByVal Value As CUserInfoCollection)
             Me.myUserCollection = Value
@@ -35,9 +31,7 @@ Imports DRADEVIO.bt.psa.v4.DataObjectV511s.Device.UserAuth
 
     Public Property TrackCollection() As CTrackInfoCollection
         Get
-            Dim GetValue_TrackCollection As CTrackInfoCollection
-            GetValue_TrackCollection = Me.myTrackCollection
-            Return GetValue_TrackCollection
+            Return Me.myTrackCollection
         End Get
         Set(ByVal Value As CTrackInfoCollection)
             Me.myTrackCollection = Value
@@ -46,9 +40,7 @@ Imports DRADEVIO.bt.psa.v4.DataObjectV511s.Device.UserAuth
 
     Public Property AuthCapability() As CAuthCapability
         Get
-            Dim GetValue_AuthCapability As CAuthCapability
-            GetValue_AuthCapability = Me.myAuthCapability
-            Return GetValue_AuthCapability
+            Return Me.myAuthCapability
         End Get
         Set(ByVal Value As CAuthCapability)
             Me.myAuthCapability = Value
@@ -57,9 +49,7 @@ Imports DRADEVIO.bt.psa.v4.DataObjectV511s.Device.UserAuth
 
     Public Property MiddleServerInf() As CMiddleServerInf
         Get
-            Dim GetValue_MiddleServerInf As CMiddleServerInf
-            GetValue_MiddleServerInf = Me.myMiddleServerInf
-            Return GetValue_MiddleServerInf
+            Return Me.myMiddleServerInf
         End Get
         Set(ByVal Value As CMiddleServerInf)
             Me.myMiddleServerInf = Value

@@ -11,9 +11,7 @@ Namespace Box
 
     Property UserName() As String
         Get
-            Dim GetValue_UserName As String
-            GetValue_UserName = Me.myUserName
-            Return GetValue_UserName
+            Return Me.myUserName
         End Get
         Set(ByVal Value As String)
             Me.myUserName = Value
@@ -22,9 +20,7 @@ Namespace Box
 
     Property CreatorName() As String
         Get
-            Dim GetValue_CreateName As String
-            GetValue_CreateName = Me.myCreatorName
-            Return GetValue_CreateName
+            Return Me.myCreatorName
         End Get
         Set(ByVal Value As String)
             Me.myCreatorName = Value
@@ -33,9 +29,7 @@ Namespace Box
 
     Public Property Time() As DRADEVIO.bt.psa.v4.DataObjectV511s.Device.Common.CCommonTime
         Get
-            Dim GetTime As DRADEVIO.bt.psa.v4.DataObjectV511s.Device.Common.CCommonTime
-            GetTime = Me.myTime
-            Return GetTime
+            Return Me.myTime
         End Get
         Set(ByVal Value As DRADEVIO.bt.psa.v4.DataObjectV511s.Device.Common.CCommonTime)
             Me.myTime = Value

@@ -14,9 +14,7 @@ Public Class CSystemBoxConfiguration
 
     Public Property Revival() As CSystemBoxConfigurationSetting
         Get
-            Dim result As CSystemBoxConfigurationSetting
-            result = Me.myRevival
-            Return result
+            Return Me.myRevival
         End Get
         Set(ByVal value As CSystemBoxConfigurationSetting)
             Me.myRevival = value
@@ -25,9 +23,7 @@ Public Class CSystemBoxConfiguration
 
     Public Property PollingSend() As CSystemBoxConfigurationSetting
         Get
-            Dim result As CSystemBoxConfigurationSetting
-            result = Me.myPollingSend
-            Return result
+            Return Me.myPollingSend
         End Get
         Set(ByVal value As CSystemBoxConfigurationSetting)
             Me.myPollingSend = value
@@ -36,9 +32,7 @@ Public Class CSystemBoxConfiguration
 
     Public Property ConfirmationPrint() As CSystemBoxConfigurationSetting
         Get
-            Dim result As CSystemBoxConfigurationSetting
-            result = Me.myConfirmationPrint
-            Return result
+            Return Me.myConfirmationPrint
         End Get
         Set(ByVal value As CSystemBoxConfigurationSetting)
             Me.myConfirmationPrint = value
@@ -47,9 +41,7 @@ Public Class CSystemBoxConfiguration
 
     Public Property SecretDocument() As CSystemBoxConfigurationSetting
         Get
-            Dim result As CSystemBoxConfigurationSetting
-            result = Me.mySecretDocument
-            Return result
+            Return Me.mySecretDocument
         End Get
         Set(ByVal value As CSystemBoxConfigurationSetting)
             Me.mySecretDocument = value
@@ -58,9 +50,7 @@ Public Class CSystemBoxConfiguration
 
     Public Property ForceMemoryReceive() As CSystemBoxConfigurationSetting
         Get
-            Dim result As CSystemBoxConfigurationSetting
-            result = Me.myForceMemoryReceive
-            Return result
+            Return Me.myForceMemoryReceive
         End Get
         Set(ByVal value As CSystemBoxConfigurationSetting)
             Me.myForceMemoryReceive = value

@@ -12,9 +12,7 @@ Public Class CSystemBoxConfigurationSetting
 
     Public Property Enable() As String
         Get
-            Dim result As String
-            result = Me.myEnable
-            Return result
+            Return Me.myEnable
         End Get
         Set(ByVal value As String)
             Me.myEnable = value
@@ -23,9 +21,7 @@ Public Class CSystemBoxConfigurationSetting
 
     Public Property NumberOfDocument() As String
         Get
-            Dim result As String
-            result = Me.myNumberOfDocument
-            Return result
+            Return Me.myNumberOfDocument
         End Get
         Set(ByVal value As String)
             Me.myNumberOfDocument = value
@@ -34,9 +30,7 @@ Public Class CSystemBoxConfigurationSetting
 
     Public Property MaxNumberOfDocument() As String
         Get
-            Dim result As String
-            result = Me.myMaxNumberOfDocument
-            Return result
+            Return Me.myMaxNumberOfDocument
         End Get
         Set(ByVal value As String)
             Me.myMaxNumberOfDocument = value
