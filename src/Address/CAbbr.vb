@@ -38,7 +38,7 @@ Namespace Address
     ''' </summary>
     Private myOldAbbrNo As String = "" ' 短縮シリアルNo（保存用：非保存項目）
     ''' <summary>
-    ''' DispAbbrNo pads to this width with its own literal 4.
+    ''' DispAbbrNo pads to this width.
     ''' </summary>
     Public Const LENGTH_NUMBER As Integer = 4 '数字の最大桁数
 #End Region
@@ -576,9 +576,9 @@ Namespace Address
         Get
             ' A numeric value is padded to four digits, so "7" becomes "0007"; a longer value is
             ' not cut, so "12345" stays as it is. A value that is not numeric, including "", gives
-            ' "". The width 4 is a literal and equals LENGTH_NUMBER without being tied to it.
+            ' "".
             If IsNumeric(Me.myAbbrNo) Then
-                Return Me.myAbbrNo.PadLeft(4, "0"c)
+                Return Me.myAbbrNo.PadLeft(LENGTH_NUMBER, "0"c)
             Else
                 Return ""
             End If

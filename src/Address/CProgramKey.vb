@@ -438,7 +438,7 @@ Public Class CProgramKey
             ' IsNumeric guards the padding, so a non-numeric or empty KeyNo shows as blank. "7"
             ' becomes "007", while "1234" stays as it is because PadLeft never truncates.
             If IsNumeric(Me.myKeyNo) Then
-                Return Me.myKeyNo.PadLeft(3, "0"c)
+                Return Me.myKeyNo.PadLeft(LENGTH_NUMBER, "0"c)
             End If
             Return ""
         End Get
