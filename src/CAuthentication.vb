@@ -171,10 +171,10 @@ Imports DRADEVIO.bt.psa.v4.DataObjectV511s.Device.UserAuth
             Case CAuthSetting.EAuthModeSimple.UserAuthAndTrack
                 'ユーザー認証と部門管理を連携して使用時
                 '総登録可能数　－　ユーザー登録可能数　が有効
-                Dim headerValue As Integer = Convert.ToInt32(Me.AuthCapability.MaxEntry)
-                Dim detailValue As Integer = Convert.ToInt32(Me.AuthSetting.AuthMode.AssignedAuthUser)
+                Dim maxEntryCount As Integer = Convert.ToInt32(Me.AuthCapability.MaxEntry)
+                Dim userEntryCount As Integer = Convert.ToInt32(Me.AuthSetting.AuthMode.AssignedAuthUser)
 
-                Return (headerValue - detailValue)
+                Return (maxEntryCount - userEntryCount)
             Case CAuthSetting.EAuthModeSimple.ErrorMode
                 Return 0
         End Select
