@@ -21,7 +21,7 @@ Public Class AddressTests
     End Function
 
     <Fact>
-    Public Sub A1_AbbrExportPutsEachValueInItsColumn()
+    Public Sub AbbrExportPutsEachValueInItsColumn()
         Dim abbr As New Address.CAbbr With {.AbbrNo = "7"}
         With abbr.SendConfiguration.AddressInfo
             .SendMode = "Ftp"
@@ -46,7 +46,7 @@ Public Class AddressTests
     End Sub
 
     <Fact>
-    Public Sub A2_GroupExportJoinsMembersWithColons()
+    Public Sub GroupExportJoinsMembersWithColons()
         Dim group As New Address.CGroupAbbr With {.GroupAbbrNo = "5", .Name = "Team", .SendGroup = "Fax"}
         group.ReferLicence.UseReferLicence = "On"
         Assert.Equal(10, Address.CGroupAbbr.GetPackageHeader().Split(TAB).Length)
@@ -58,7 +58,7 @@ Public Class AddressTests
     End Sub
 
     <Fact>
-    Public Sub A3_ProgramKeyExportPutsEachValueInItsColumn()
+    Public Sub ProgramKeyExportPutsEachValueInItsColumn()
         Dim key As New Address.CProgramKey With {.KeyNo = "7"}
         key.ScanConfiguration.Zoom.XYZoom.X = "50"
         key.PrintConfiguration.TextPrintInfo.PageStamp.PositionAdjust.Horizontal.Value = "12"
@@ -78,7 +78,7 @@ Public Class AddressTests
     End Sub
 
     <Fact>
-    Public Sub A4_EditFlagGivesTheEntryStates()
+    Public Sub EditFlagGivesTheEntryStates()
         For Each flag As Common.CEnumDefine.EEditFlag In [Enum].GetValues(GetType(Common.CEnumDefine.EEditFlag))
             Dim name = flag.ToString()
             Dim entry = {"Registered", "Modified", "Appended"}.Contains(name)
@@ -96,7 +96,7 @@ Public Class AddressTests
     End Sub
 
     <Fact>
-    Public Sub A5_CollectionsCountRegisteredEntries()
+    Public Sub CollectionsCountRegisteredEntries()
         Dim abbrs As New Address.CAbbrCollection
         For Each item In {(REG, "Email"), (REG, "Fax"), (Common.CEnumDefine.EEditFlag.Modified, "Email"), (Common.CEnumDefine.EEditFlag.Deleted, "Email")}
             Dim abbr As New Address.CAbbr With {.AbbrNo = CStr(abbrs.Count + 1), .EditFlag = item.Item1}
@@ -125,7 +125,7 @@ Public Class AddressTests
     End Sub
 
     <Fact>
-    Public Sub A6_SendModeGroupAndModelAreClassified()
+    Public Sub SendModeGroupAndModelAreClassified()
         Dim abbr As New Address.CAbbr
         Dim key As New Address.CProgramKey
         For Each item In {("Email", "Email"), ("", "NotRegistered"), ("WebDav", "WebDav"), ("email", "None")}
@@ -148,14 +148,14 @@ Public Class AddressTests
     End Sub
 
     <Fact>
-    Public Sub A7_DisplayNumbersArePadded()
+    Public Sub DisplayNumbersArePadded()
         Assert.Equal({"0007", "12345", ""}, Array.ConvertAll({"7", "12345", "x"}, Function(no) New Address.CAbbr With {.AbbrNo = no}.DispAbbrNo))
         Assert.Equal("007", New Address.CGroupAbbr With {.GroupAbbrNo = "7"}.DispGroupAbbrNo)
         Assert.Equal({"007", ""}, Array.ConvertAll({"7", ""}, Function(no) New Address.CProgramKey With {.KeyNo = no}.DispKeyNo))
     End Sub
 
     <Fact>
-    Public Sub A8_SetDefaultKeepsNumberAndFlagUnlessInit()
+    Public Sub SetDefaultKeepsNumberAndFlagUnlessInit()
         Dim abbr As New Address.CAbbr With {.AbbrNo = "7", .Name = "Bob", .EditFlag = REG, .AddressKind = "Private"}
         abbr.SendConfiguration.AddressInfo.FtpServerMode.User = "u"
         abbr.SendConfiguration.AddressInfo.WebDavMode.PortNo = "8080"
@@ -184,7 +184,7 @@ Public Class AddressTests
     End Sub
 
     <Fact>
-    Public Sub A9_KeyStringFindsDuplicateDestinations()
+    Public Sub KeyStringFindsDuplicateDestinations()
         Dim a As New Address.CAbbr
         a.SetDefault(True)
         a.Name = "Bob"
@@ -203,7 +203,7 @@ Public Class AddressTests
     End Sub
 
     <Fact>
-    Public Sub A10_AbbrCollectionIsCopyPastable()
+    Public Sub AbbrCollectionIsCopyPastable()
         Dim abbrs As New Address.CAbbrCollection
         abbrs.Add(New Address.CAbbr With {.AbbrNo = "1", .EditFlag = REG})
         abbrs.Add(New Address.CAbbr With {.AbbrNo = "2", .EditFlag = Common.CEnumDefine.EEditFlag.Deleted})
