@@ -234,8 +234,8 @@ Namespace AdminSetting.Permanent
 
         ''' <summary>
         ''' Strings are immutable, so sharing them between copies is harmless.
-        ''' HddTemporaryOverwrite, InspectLog, HoldBoxJob and DeleteTouchAndPrint go through their
-        ''' own Copy, so editing those on the result leaves this instance unchanged.
+        ''' HddTemporaryOverwrite, InspectLog, HoldBoxJob, DeleteTouchAndPrint and DeleteBoxDocument go
+        ''' through their own Copy, so editing those on the result leaves this instance unchanged.
         ''' </summary>
         Public Function Copy() As CSecurity
             Dim tmpCSecurity As New CSecurity
