@@ -4,11 +4,11 @@ Namespace AdminSetting.Permanent
 	<System.Xml.Serialization.XmlType("Power")> _
 	Public Class CPower
 		''' <summary>
-		''' ￼低電力モード設定 Low Power mode setting
+		''' 低電力モード設定 Low Power mode setting
 		''' </summary>
         Private myLowPower As New CLowPower
         ''' <summary>
-        ''' ￼ActivateStartから遷移するモード Mode tu change from Active Start mode
+        ''' ActivateStartから遷移するモード Mode tu change from Active Start mode
         ''' </summary>
         Private mySleepMode As New CSleepMode
         ''' <summary>

@@ -3,7 +3,7 @@ Imports DRADEVIO.bt.psa.v4.DataObjectV511s.Device.AdminSetting.Permanent.Paramet
 Namespace AdminSetting.Permanent
 	Public Class CPrintSetting
 		''' <summary>
-		''' ￼印刷設定　PrintSetting
+		''' 印刷設定　PrintSetting
 		''' </summary>
         Private myGeneralSetting As New CGeneralSetting
         Private myPclSetting As New CPclSetting
@@ -45,7 +45,7 @@ Namespace AdminSetting.Permanent
             End Set
         End Property
         ''' <summary>
-        ''' ￼USBダイレクト印刷設定 UsbPrintSetting
+        ''' USBダイレクト印刷設定 UsbPrintSetting
         ''' </summary>
         ''' <remarks>USBプリント設定</remarks>
         Public Property UsbPrint() As CUsbPrint
